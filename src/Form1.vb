@@ -126,7 +126,7 @@ Public Class Form1
 
     ''' <summary>
     ''' With no saved key, OpenSubKey returns Nothing, GetValue throws, and the Catch applies the
-    ''' first-run defaults. CurrentLanguage is left untouched in that case.
+    ''' first-run defaults, English among them.
     ''' </summary>
     Private Sub LoadPrefs()
         Try
@@ -168,6 +168,7 @@ Public Class Form1
             TextBox1.Text = ""
             TextBox2.Text = ""
             TextBox3.Text = "<YYYY>\<MMMM>\Photo <YYYY>.<MM>.<DD> <hh>:<mm>:<ss>"
+            CurrentLanguage = "EN"
             CheckBox1.Checked = False
         End Try
     End Sub
