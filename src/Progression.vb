@@ -11,7 +11,7 @@ Public Class Progression
 #Region "Load Form"
 
     Private Sub Progression_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        SetStrings()
     End Sub
 
 #End Region
@@ -19,7 +19,7 @@ Public Class Progression
 #Region "Procedures"
 
     Private Sub SetStrings()
-        Me.Button1.Text = GetString(15)
+        Me.Button1.Text = GetString(16)
     End Sub
 
 #End Region
