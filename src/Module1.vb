@@ -31,8 +31,8 @@ Module Module1
         Do Until EOF(1)
             sLine = LineInput(1)
             sString = Mid(sLine, InStr(sLine, "]") + 1)
-            iLine = CInt(Mid(sLine, 2, InStr(sLine, "]") - 3))
-            MsgBox(sString & vbCrLf & iLine)
+            iLine = CInt(Mid(sLine, 2, InStr(sLine, "]") - 2))
+            AddString(iLine, sString)
         Loop
 
         FileClose(1)
