@@ -1,8 +1,9 @@
 #!/usr/bin/env bash
 # bash run.sh test: builds the program and its tests, and runs the tests under Mono and Xvfb.
 # bash run.sh start: builds and starts the program (under Xvfb when no display is set).
+# The program starts in the caller's working directory, where it looks for lng\<code> files.
 set -euo pipefail
-cd "$(dirname "$0")"
+root=$(dirname "$0")
 
 if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || [ ! -e /usr/lib/libgdiplus.so ]; then
     apt-get update -qq
@@ -14,13 +15,13 @@ display() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 
 
 case "${1:-}" in
 test)
-    dotnet build tests -v q -nologo
+    dotnet build "$root/tests" -v q -nologo
     packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
     display mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-        tests/bin/Debug/net48/EXIFSorter.Tests.dll -noappdomain ;;
+        "$root/tests/bin/Debug/net48/EXIFSorter.Tests.dll" -noappdomain ;;
 start)
-    dotnet build src -v q -nologo
-    display mono src/bin/Debug/net48/EXIFSorter.exe ;;
+    dotnet build "$root/src" -v q -nologo
+    display mono "$root/src/bin/Debug/net48/EXIFSorter.exe" ;;
 *)
     echo "usage: bash run.sh test|start" >&2; exit 2 ;;
 esac
