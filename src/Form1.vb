@@ -242,32 +242,38 @@ Public Class Form1
 
         ControlBox = False
 
-        BrowseDir(SourceDir)
+        ' A folder that cannot be listed or a file that cannot be read or copied ends the run with
+        ' its error, and the form is given back below.
+        Try
+            BrowseDir(SourceDir)
 
-        ProgBox.ProgressBar1.Minimum = 0
-        ProgBox.ProgressBar1.Value = 0
-        ' With no files, Maximum is 0 and the copy loop does not run.
-        ProgBox.ProgressBar1.Maximum = CInt(FilesToCopy.Count.ToString())
+            ProgBox.ProgressBar1.Minimum = 0
+            ProgBox.ProgressBar1.Value = 0
+            ' With no files, Maximum is 0 and the copy loop does not run.
+            ProgBox.ProgressBar1.Maximum = CInt(FilesToCopy.Count.ToString())
 
-        For Each FileName In FilesToCopy
-            NumFile += 1
-            ProgBox.ProgressBar1.Value = NumFile
-            ProgBox.Label1.Text = GetString(14) & " " & FileName
-            ProgBox.Label3.Text = NumFile.ToString & "/" & FilesToCopy.Count.ToString
-            Application.DoEvents()
-            CopyAndRename(FileName, DestinationDir, FormatString, ReDate)
-            ' Stop is only checked after a copy, so the current file always finishes.
-            If ProgBox.STOPRUN Then Exit For
-        Next
+            For Each FileName In FilesToCopy
+                NumFile += 1
+                ProgBox.ProgressBar1.Value = NumFile
+                ProgBox.Label1.Text = GetString(14) & " " & FileName
+                ProgBox.Label3.Text = NumFile.ToString & "/" & FilesToCopy.Count.ToString
+                Application.DoEvents()
+                CopyAndRename(FileName, DestinationDir, FormatString, ReDate)
+                ' Stop is only checked after a copy, so the current file always finishes.
+                If ProgBox.STOPRUN Then Exit For
+            Next
 
-        If ProgBox.STOPRUN Then MsgBox(GetString(17)) Else MsgBox(GetString(18))
+            If ProgBox.STOPRUN Then MsgBox(GetString(17)) Else MsgBox(GetString(18))
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
 
         For Each cnt As Control In Me.Controls
             cnt.Enabled = True
         Next
 
         ControlBox = True
-        ProgBox.Visible = False
+        ProgBox.Close()
         Me.BringToFront()
 
     End Sub

@@ -28,14 +28,17 @@ Module Module1
         ' Other codes read lng\<code> relative to the working directory, always on file number 1.
         FileOpen(1, "lng\" + Language, OpenMode.Input)
 
-        Do Until EOF(1)
-            sLine = LineInput(1)
-            sString = Mid(sLine, InStr(sLine, "]") + 1)
-            iLine = CInt(Mid(sLine, 2, InStr(sLine, "]") - 2))
-            AddString(iLine, sString)
-        Loop
-
-        FileClose(1)
+        ' The file is closed even when a line cannot be read, so file number 1 is free for the next load.
+        Try
+            Do Until EOF(1)
+                sLine = LineInput(1)
+                sString = Mid(sLine, InStr(sLine, "]") + 1)
+                iLine = CInt(Mid(sLine, 2, InStr(sLine, "]") - 2))
+                AddString(iLine, sString)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
     Public Function GetLanguages() As Collection

@@ -86,6 +86,13 @@ Public Class SortTests
     End Sub
 
     <Fact>
+    Public Sub MissingSourceEndsRunWithErrorAndFreesForm()
+        Directory.Delete(Source, True)
+        Assert.Contains("source", Sort())
+        Assert.True(Main.ControlBox And Main.Button4.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub FormatTokensShortAndLongAndColons()
         Main.TextBox3.Text = "<YY> <YYYY> <M> <MM> <MMM> <MMMM> <D> <DD> <DDD> <DDDD> <h> <hh> <m> <mm> <s> <ss>:x"
         Sort()
