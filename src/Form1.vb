@@ -250,7 +250,7 @@ Public Class Form1
             ProgBox.ProgressBar1.Minimum = 0
             ProgBox.ProgressBar1.Value = 0
             ' With no files, Maximum is 0 and the copy loop does not run.
-            ProgBox.ProgressBar1.Maximum = CInt(FilesToCopy.Count.ToString())
+            ProgBox.ProgressBar1.Maximum = FilesToCopy.Count
 
             For Each FileName In FilesToCopy
                 NumFile += 1
