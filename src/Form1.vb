@@ -11,9 +11,9 @@ Public Class Form1
         ''' the file.
         ''' </summary>
         Sub GetInfoFromFile(ByVal FileName As String)
-            Dim ExifWorks0 As New ExifWorks(FileName)
-            OriginalDate = ExifWorks0.DateTimeOriginal
-            ExifWorks0.Dispose()
+            Dim Exif As New ExifWorks(FileName)
+            OriginalDate = Exif.DateTimeOriginal
+            Exif.Dispose()
         End Sub
         Function GetYear() As String
             Return Format(OriginalDate, "yyyy")
@@ -359,8 +359,8 @@ Public Class Form1
     End Sub
 
     Private Sub AProposDePhotoSorterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AProposDePhotoSorterToolStripMenuItem.Click
-        Dim AboutBox0 As New AboutBox1
-        AboutBox0.ShowDialog(Me)
+        Dim About As New AboutBox1
+        About.ShowDialog(Me)
     End Sub
 
     Private Sub SiteWEBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SiteWEBToolStripMenuItem.Click
